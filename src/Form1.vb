@@ -4,7 +4,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         HostTextBox.Text = "<Enter IP address to Ping>"
-        HostTextBox.Text = "192.168.0.1"
+        HostTextBox.Text = My.Settings.Host
 
         ListView1.View = View.Details
         ListView1.Columns.Add("Count", 40)
@@ -28,10 +28,11 @@ Public Class Form1
                 ListView1.Items(ListView1.Items.Count - 1).SubItems.Add("Destination Host Unreachable")
             ElseIf pingreply.Status = Net.NetworkInformation.IPStatus.TimedOut Then
                 ListView1.Items(ListView1.Items.Count - 1).SubItems.Add("Timeout")
+            Else
+                ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(pingreply.Status.ToString())
             End If
 
-            ' Runs for every status. For a status other than the three above no status text is
-            ' added, so the time lands in the Status column.
+            ' Runs for every status: adds the round trip time in the Time column.
             ListView1.Items(ListView1.Items.Count - 1).SubItems.Add(CStr(pingreply.RoundtripTime))
 
         Catch ex As Exception
