@@ -41,6 +41,7 @@ Public Class Form1
             ' the flag when it ends.
             ErrorCode = 1
         End Try
+        pingclass.Dispose()
 
         Return 0
     End Function
