@@ -61,8 +61,6 @@ Public Class Form1
     End Sub
 
     Private Sub PingButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PingButton.Click
-        Dim result As String = " "
-
         ListView1.Items.Clear()
         ListView1.Refresh()
         ListView1.View = View.Details
@@ -78,7 +76,7 @@ Public Class Form1
                 PingButton.Enabled = False
                 ListView1.Items.Add(CStr(i))
                 ListView1.Items(ListView1.Items.Count - 1).SubItems.Add("Pinging " & HostTextBox.Text)
-                result = CStr(Ping(HostTextBox.Text))
+                Ping(HostTextBox.Text)
                 ListView1.Refresh()
             End If
         Next
